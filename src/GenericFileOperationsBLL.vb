@@ -1,0 +1,48 @@
+Imports System.IO
+
+Module GenericFileOperationsBLL
+
+    ''' <summary>
+    ''' Subfolders are walked depth-first before the current folder's files. Returns True even when
+    ''' no operation matches.
+    ''' </summary>
+    Public Function LoopThroughFiles(ByVal StartingFolder As String, ByVal CheckSubFolder As Boolean, ByVal FileExtnType As String, ByVal FileOperation As String) As Boolean
+
+        Dim StartFolder As DirectoryInfo = New DirectoryInfo(StartingFolder)
+
+        Dim FileNameExtn As String = ""
+        Dim FileNameOnly As String = ""
+        Dim CurrentFileNameAndPath As String = ""
+        Dim NewFileName As String = ""
+        Dim SubFoldersInCurrent() As String
+        Dim FolInCurr As String
+        Dim FileIsLocked As Boolean = False
+        Dim CurrentExtn As String = ""
+
+        If CheckSubFolder = True Then
+            ' FileExtnType filters the subfolder names here. The files below are taken by GetFiles
+            ' with no filter.
+            SubFoldersInCurrent = System.IO.Directory.GetDirectories(StartingFolder, FileExtnType)
+            For Each FolInCurr In SubFoldersInCurrent
+                LoopThroughFiles(FolInCurr, True, FileExtnType, FileOperation)
+            Next
+        End If
+
+        For Each FilInCurr As FileInfo In StartFolder.GetFiles()
+
+            'Get various file and folder names
+            CurrentExtn = LCase(FilInCurr.Extension)
+            FileNameOnly = LCase(FilInCurr.Name)
+            CurrentFileNameAndPath = FilInCurr.FullName
+            Select Case FileOperation
+                Case "FILENAME2LOWERCASE"
+                    NewFileName = LCase(FileNameOnly)
+                    ' The new name must be a bare name with no path. It includes the lowercased
+                    ' extension.
+                    My.Computer.FileSystem.RenameFile(CurrentFileNameAndPath, FileNameOnly)
+            End Select
+        Next
+
+        Return True
+    End Function
+End Module
