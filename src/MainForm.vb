@@ -71,7 +71,7 @@ Public Class MainForm
                 ' entry. Extensions are unique in the table, so the loop below matches at most one
                 ' row.
                 fileXTN = LCase(fi.Extension)
-
+                If fileXTN = ".com" Or fileXTN = ".exe" Then Continue For
 
                 For j = 0 To ds.Tables(0).Rows.Count - 1
                     If ds.Tables(0).Rows(j)(0) = fileXTN Then
@@ -125,10 +125,8 @@ Public Class MainForm
             Exit Sub
         End If
 
-        ' This tests the highlighted entry, while the loop below works on the checked entries.
-        ' With an entry highlighted but none checked, validation passes and the loop runs zero
-        ' times.
-        ChkItemSelected = (ChkdLB1.SelectedIndex <> -1)
+        ' This tests the checked entries, the ones the loop below works on.
+        ChkItemSelected = (ChkdLB1.CheckedItems.Count > 0)
         If Not ChkItemSelected Then
             lbl_Status.Text = "Please select the file types (step 2)"
             lbl_Status.ForeColor = Color.Red
@@ -363,7 +361,7 @@ Public Class MainForm
     ''' StartNum and StepNum feed only the numbering cases, and ShortenBy and ShortSideFrom feed
     ''' only SHORTEN.
     ''' </summary>
-    Private Function LoopThroughFiles(ByVal StartingFolder As String, ByVal CheckSubFolder As Boolean, ByVal FileExtnType As String, ByVal FileOperation As String, Optional ByVal StartNum As Integer = 1, Optional ByVal StepNum As Integer = 1, Optional ByVal ResetAtFolder As Boolean = True, Optional ByVal ShortenBy As Integer = 5, Optional ByVal ShortSideFrom As String = "L") As Boolean
+    Private Function LoopThroughFiles(ByVal StartingFolder As String, ByVal CheckSubFolder As Boolean, ByVal FileExtnType As String, ByVal FileOperation As String, Optional ByRef StartNum As Integer = 1, Optional ByVal StepNum As Integer = 1, Optional ByVal ResetAtFolder As Boolean = True, Optional ByVal ShortenBy As Integer = 5, Optional ByVal ShortSideFrom As String = "L") As Boolean
 
         'This function gathers all files with the given extension in the folder 
         Dim DestDir As New System.IO.DirectoryInfo(StartingFolder)
@@ -382,9 +380,9 @@ Public Class MainForm
         Dim LoopTempNum As Integer = 0
         Dim StepIncrement As Integer = 0
 
-        ' Each folder starts counting at StartNum, because the recursive call below passes
-        ' StartNum and not the running count. With 1 and step 1, every subfolder numbers its files
-        ' 1, 2, 3 again.
+        ' The recursive call below passes the running count. Unless ResetAtFolder is set, it
+        ' comes back advanced, so the count runs on across folders; otherwise every folder
+        ' starts again at StartNum.
         LoopTempNum = StartNum
         StepIncrement = StepNum
 
@@ -393,18 +391,20 @@ Public Class MainForm
         If CheckSubFolder Then
             Dim subDirs() As String = System.IO.Directory.GetDirectories(StartingFolder)
             For Each SubFolder In subDirs
-                LoopThroughFiles(SubFolder, True, FileExtnType, FileOperation, StartNum, StepNum, ResetAtFolder, ShortenBy, ShortSideFrom)
+                LoopThroughFiles(SubFolder, True, FileExtnType, FileOperation, LoopTempNum, StepNum, ResetAtFolder, ShortenBy, ShortSideFrom)
 
             Next
 
         End If
 
-        ' The pattern is "*" plus a lowercased extension from the scan, e.g. "*.jpg". GetFiles
+        ' The pattern is "*" plus a lowercased extension from the scan, e.g. "*.jpg", and it is
+        ' matched against the lowercased extension, as the scan counted it. GetFiles
         ' returns an array built before any rename, so renamed files are not revisited in this
         ' pass. A file with no extension appears in the scan as "", and checking it gives the
-        ' pattern "*", which matches every file in the folder.
-        For Each fi As System.IO.FileInfo In DestDir.GetFiles(FileExtnType)
+        ' pattern "*", which matches every file in the folder. ".com" and ".exe" files are left out.
+        For Each fi As System.IO.FileInfo In DestDir.GetFiles()
             XTNStr = LCase(fi.Extension)
+            If (FileExtnType <> "*" And FileExtnType <> "*" & XTNStr) Or XTNStr = ".com" Or XTNStr = ".exe" Then Continue For
 
             SrcFileNameNC = fi.Name
             DestFullNameNC = fi.FullName
@@ -751,6 +751,7 @@ Public Class MainForm
             LoopTempNum = LoopTempNum + StepIncrement
         Next
 
+        If Not ResetAtFolder Then StartNum = LoopTempNum
         Return True
     End Function
 
@@ -908,6 +909,8 @@ Optional ByVal NewTitle As String = "") As Boolean
 
             ObjStreamReader = New IO.StreamReader(ObjResp.GetResponseStream)
             UpdateContents = ObjStreamReader.ReadToEnd()
+            ' Closing the reader closes the response, which frees the connection for the next check.
+            ObjStreamReader.Close()
 
             If UpdateContents.Contains(Application.ProductVersion) Then
                 lbl_Status.Text = "new version is available ! Please visit the link below."
