@@ -58,23 +58,24 @@ Public Class MainFormTests
         Assert.True(Form.cb_showAtStart.Checked)
     End Sub
 
-    <Fact>
-    Public Sub ShowAtStartupHoldsAcrossStarts()
-        Form.cb_showAtStart.Checked = False
+    ''' <summary>Closes the form and saves the settings, as the program does on exit, then starts again.</summary>
+    Private Sub Restart()
         Form.Close()
         Global.BelneTor.My.MySettings.Default.Save()
         Global.BelneTor.My.MySettings.Default.Reload()
         Form = Global.BelneTor.My.MyProject.Forms.MainForm
         Form.Show()
+    End Sub
+
+    <Fact>
+    Public Sub ShowAtStartupHoldsAcrossStarts()
+        Form.cb_showAtStart.Checked = False
+        Restart()
         Assert.Equal(0, Form.TaskTabs.SelectedIndex)
         Assert.False(Form.cb_showAtStart.Checked)
         Form.TaskTabs.SelectTab(2)
         Form.cb_showAtStart.Checked = True
-        Form.Close()
-        Global.BelneTor.My.MySettings.Default.Save()
-        Global.BelneTor.My.MySettings.Default.Reload()
-        Form = Global.BelneTor.My.MyProject.Forms.MainForm
-        Form.Show()
+        Restart()
         Assert.Equal(2, Form.TaskTabs.SelectedIndex)
     End Sub
 
