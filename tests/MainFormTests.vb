@@ -91,11 +91,10 @@ Public Class MainFormTests
         Assert.Equal({".jpg", ".txt"}, Form.ChkdLB1.Items.Cast(Of String)())
     End Sub
 
-    ' Mono's StrConv capitalises after the dot too, where Windows gives "My File.txt".
     <Theory>
     <InlineData("UPPERCASE", "MY FILE.TXT")>
     <InlineData("lowercase", "my file.txt")>
-    <InlineData("Proper Case", "My File.Txt")>
+    <InlineData("Proper Case", "My File.txt")>
     <InlineData("CaMeL cAsE", "My fIlE.TxT")>
     Public Sub ChangesCase(mode As String, expected As String)
         Browse("my file.Txt")
