@@ -20,15 +20,14 @@ Module GenericFileOperationsBLL
         Dim CurrentExtn As String = ""
 
         If CheckSubFolder = True Then
-            ' FileExtnType filters the subfolder names here. The files below are taken by GetFiles
-            ' with no filter.
-            SubFoldersInCurrent = System.IO.Directory.GetDirectories(StartingFolder, FileExtnType)
+            ' Every subfolder is walked. FileExtnType filters the files below.
+            SubFoldersInCurrent = System.IO.Directory.GetDirectories(StartingFolder)
             For Each FolInCurr In SubFoldersInCurrent
                 LoopThroughFiles(FolInCurr, True, FileExtnType, FileOperation)
             Next
         End If
 
-        For Each FilInCurr As FileInfo In StartFolder.GetFiles()
+        For Each FilInCurr As FileInfo In StartFolder.GetFiles(FileExtnType)
 
             'Get various file and folder names
             CurrentExtn = LCase(FilInCurr.Extension)
@@ -38,8 +37,10 @@ Module GenericFileOperationsBLL
                 Case "FILENAME2LOWERCASE"
                     NewFileName = LCase(FileNameOnly)
                     ' The new name must be a bare name with no path. It includes the lowercased
-                    ' extension.
-                    My.Computer.FileSystem.RenameFile(CurrentFileNameAndPath, FileNameOnly)
+                    ' extension. A name that is already lowercase is left as it is.
+                    If Not FilInCurr.Name = NewFileName Then
+                        My.Computer.FileSystem.RenameFile(CurrentFileNameAndPath, FileNameOnly)
+                    End If
             End Select
         Next
 

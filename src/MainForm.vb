@@ -350,14 +350,17 @@ Public Class MainForm
 
         Next
 
-        lbl_Status.Text = " done !"
-        lbl_Status.ForeColor = Color.Black
+        ' A rename that failed leaves its message in the status line instead.
+        If lbl_Status.Text = " processing..." Then
+            lbl_Status.Text = " done !"
+            lbl_Status.ForeColor = Color.Black
+        End If
         Refresh()
 
     End Sub
     ''' <summary>
     ''' Renames the files in StartingFolder that match FileExtnType according to FileOperation,
-    ''' after first recursing into subfolders when asked. Rename exceptions are not caught here.
+    ''' after first recursing into subfolders when asked. A file whose rename fails keeps its name.
     ''' StartNum and StepNum feed only the numbering cases, and ShortenBy and ShortSideFrom feed
     ''' only SHORTEN.
     ''' </summary>
@@ -410,340 +413,349 @@ Public Class MainForm
             DestFullNameNC = fi.FullName
 
 
-            Select Case FileOperation
+            Try
+                Select Case FileOperation
 
-                Case "FILENAME2LOWERCASE"
+                    Case "FILENAME2LOWERCASE"
 
-                    NewNameNC = LCase(SrcFileNameNC)
+                        NewNameNC = LCase(SrcFileNameNC)
 
-                    ' The comparison is case-sensitive, so a change of letter case alone counts as
-                    ' a new name. UCase, LCase and StrConv act on fi.Name, so the extension is
-                    ' converted too: "Holiday.jpg" becomes "HOLIDAY.JPG".
-                    If Not SrcFileNameNC = NewNameNC Then
-                        ' A name that differs from the old one only in letter case is the same
-                        ' file to the case-insensitive Windows file system, so the file is first
-                        ' moved to an intermediate name and then to the new one. The intermediate
-                        ' name is "temp1900" plus the lowercased extension, and it must not
-                        ' already exist in this folder.
-                        My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
-                        My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
-
-
-                    End If
-
-                Case "FILENAME2UPPERCASE"
-
-                    NewNameNC = UCase(SrcFileNameNC)
-
-                    If Not SrcFileNameNC = NewNameNC Then
-                        My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
-                        My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
-
-
-                    End If
-                ' vbProperCase capitalises the first letter of each space-separated word and
-                ' lowercases the rest, so "my file.TXT" becomes "My File.txt".
-                Case "FILENAME2PROPERCASE"
-
-                    NewNameNC = StrConv(SrcFileNameNC, vbProperCase)
-
-                    If Not SrcFileNameNC = NewNameNC Then
-                        My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
-                        My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
-
-                    End If
-
-
-                Case "FILENAME2CAMELCASE"
-                    NewNameNC = fc.FN_CamelCase(SrcFileNameNC)
-
-                    If Not SrcFileNameNC = NewNameNC Then
-                        My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
-                        My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
-
-                    End If
-
-                Case "REMOVENUMBERS"
-                    NewNameNC = fc.FN_RemoveNumbers(SrcFileNameNC)
-
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    ' An existing file with the target name leaves the source untouched, as the
-                    ' Readme tab promises. Because the lookup ignores case, a target that differs
-                    ' from the source only in case also counts as existing here.
-                    If System.IO.File.Exists(destFullNameWC) Then
-
-                    Else
-
+                        ' The comparison is case-sensitive, so a change of letter case alone counts as
+                        ' a new name. UCase, LCase and StrConv act on fi.Name, so the extension is
+                        ' converted too: "Holiday.jpg" becomes "HOLIDAY.JPG".
                         If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            ' A name that differs from the old one only in letter case is the same
+                            ' file to the case-insensitive Windows file system, so the file is first
+                            ' moved to an intermediate name and then to the new one. The intermediate
+                            ' name is "temp1900" plus the lowercased extension, and it must not
+                            ' already exist in this folder.
+                            My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
+                            My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
 
-                        End If
-                    End If
-
-
-                Case "REMOVE_SPL_CHRS"
-                    NewNameNC = fc.FN_RemoveSplChars(SrcFileNameNC, True)
-
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-
-                    Else
-
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
-
-                        End If
-                    End If
-                Case "REMOVE_MULTI_SPACE"
-
-                    NewNameNC = fc.FN_RemoveMultipleSpaces(SrcFileNameNC)
-
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-
-                    Else
-
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
-
-                        End If
-                    End If
-
-
-                Case "REMOVE_ALL_SPACE"
-
-                    NewNameNC = fc.FN_RemoveAllSpaces(SrcFileNameNC)
-
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-
-                    Else
-
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
-
-                        End If
-                    End If
-
-
-                Case "REMOVE_LEADING_SPACE"
-
-                    NewNameNC = fc.FN_RemoveLeadingTrailingBothSpaces(SrcFileNameNC, "L")
-
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-
-                    Else
-
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
-
-                        End If
-                    End If
-
-
-                Case "REMOVE_TRAILING_SPACE"
-                    NewNameNC = fc.FN_RemoveLeadingTrailingBothSpaces(SrcFileNameNC, "T")
-
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-
-                    Else
-
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
-
-                        End If
-                    End If
-
-                Case "REMOVE_LEADING_TRAILING_SPACE"
-                    NewNameNC = fc.FN_RemoveLeadingTrailingBothSpaces(SrcFileNameNC, "B")
-
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-
-                    Else
-
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
-
-                        End If
-                    End If
-
-
-                Case "SHORTEN"
-                    NewNameNC = fc.FN_ShortenString(SrcFileNameNC, ShortSideFrom, ShortenBy)
-
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-
-                    Else
-
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
-
-                        End If
-                    End If
-
-                Case "PREFIX"
-
-                    NewNameNC = fc.FN_PrefixFileName(SrcFileNameNC, txt_FileNameString.Text)
-
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
-
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
 
                         End If
 
-                    End If
+                    Case "FILENAME2UPPERCASE"
 
-                Case "SUFFIX"
-                    NewNameNC = fc.FN_SuffixFileName(SrcFileNameNC, txt_FileNameString.Text)
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
+                        NewNameNC = UCase(SrcFileNameNC)
 
                         If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
+                            My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
+
+
+                        End If
+                    ' vbProperCase capitalises the first letter of each space-separated word and
+                    ' lowercases the rest, so "my file.TXT" becomes "My File.txt".
+                    Case "FILENAME2PROPERCASE"
+
+                        NewNameNC = StrConv(SrcFileNameNC, vbProperCase)
+
+                        If Not SrcFileNameNC = NewNameNC Then
+                            My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
+                            My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
 
                         End If
 
-                    End If
 
-                Case "PART_REPLACE"
-                    NewNameNC = fc.FN_PartReplaceFileName(SrcFileNameNC, tb_StrToReplace.Text, txt_FileNameString.Text)
+                    Case "FILENAME2CAMELCASE"
+                        NewNameNC = fc.FN_CamelCase(SrcFileNameNC)
 
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
                         If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
+                            My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
+
                         End If
-                    End If
 
-                Case "JUST_FULL_REPLACE"
-                    ' Every file in a folder gets the same target name. With "photo", the first
-                    ' ".jpg" becomes "photo.jpg", and every later ".jpg" there is skipped because
-                    ' that name now exists.
-                    NewNameNC = txt_FileNameString.Text
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+                    Case "REMOVENUMBERS"
+                        NewNameNC = fc.FN_RemoveNumbers(SrcFileNameNC)
 
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        ' An existing file with the target name leaves the source untouched, as the
+                        ' Readme tab promises. Because the lookup ignores case, a target that differs
+                        ' from the source only in case also counts as existing here.
+                        If System.IO.File.Exists(destFullNameWC) Then
+
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
                         End If
-                    End If
 
-                Case "FULL_REPLACE_NUM_PREFIX"
 
-                    ' The Integer counter is concatenated as its decimal text. With counter 3 and
-                    ' text "img", a ".jpg" file becomes "3img.jpg".
-                    NewNameNC = LoopTempNum & txt_FileNameString.Text
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+                    Case "REMOVE_SPL_CHRS"
+                        NewNameNC = fc.FN_RemoveSplChars(SrcFileNameNC, True)
 
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
                         End If
-                    End If
+                    Case "REMOVE_MULTI_SPACE"
 
-                Case "FULL_REPLACE_NUM_SUFFIX"
-                    NewNameNC = txt_FileNameString.Text & LoopTempNum
+                        NewNameNC = fc.FN_RemoveMultipleSpaces(SrcFileNameNC)
 
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
 
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                        If System.IO.File.Exists(destFullNameWC) Then
+
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
                         End If
-                    End If
-
-                ' The existence check runs twice: once on the text with its literal '#' and again
-                ' after '#' is replaced by the counter.
-                Case "FULL_REPLACE_NUM_REPLACE"
-
-                    NewNameNC = txt_FileNameString.Text
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
 
 
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
-                        If Not SrcFileNameNC = NewNameNC Then
+                    Case "REMOVE_ALL_SPACE"
 
-                            NewNameNC = fc.FN_PartReplaceFileName(NewNameNC & XTNStr, "#", LoopTempNum)
-                            destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+                        NewNameNC = fc.FN_RemoveAllSpaces(SrcFileNameNC)
 
-                            If System.IO.File.Exists(destFullNameWC) Then
-                            Else
-                                If Not SrcFileNameNC = NewNameNC Then
-                                    My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
+                        End If
+
+
+                    Case "REMOVE_LEADING_SPACE"
+
+                        NewNameNC = fc.FN_RemoveLeadingTrailingBothSpaces(SrcFileNameNC, "L")
+
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
+                        End If
+
+
+                    Case "REMOVE_TRAILING_SPACE"
+                        NewNameNC = fc.FN_RemoveLeadingTrailingBothSpaces(SrcFileNameNC, "T")
+
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
+                        End If
+
+                    Case "REMOVE_LEADING_TRAILING_SPACE"
+                        NewNameNC = fc.FN_RemoveLeadingTrailingBothSpaces(SrcFileNameNC, "B")
+
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
+                        End If
+
+
+                    Case "SHORTEN"
+                        NewNameNC = fc.FN_ShortenString(SrcFileNameNC, ShortSideFrom, ShortenBy)
+
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
+                        End If
+
+                    Case "PREFIX"
+
+                        NewNameNC = fc.FN_PrefixFileName(SrcFileNameNC, txt_FileNameString.Text)
+
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
+
+                        End If
+
+                    Case "SUFFIX"
+                        NewNameNC = fc.FN_SuffixFileName(SrcFileNameNC, txt_FileNameString.Text)
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
+
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+
+                            End If
+
+                        End If
+
+                    Case "PART_REPLACE"
+                        NewNameNC = fc.FN_PartReplaceFileName(SrcFileNameNC, tb_StrToReplace.Text, txt_FileNameString.Text)
+
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            End If
+                        End If
+
+                    Case "JUST_FULL_REPLACE"
+                        ' Every file in a folder gets the same target name. With "photo", the first
+                        ' ".jpg" becomes "photo.jpg", and every later ".jpg" there is skipped because
+                        ' that name now exists.
+                        NewNameNC = txt_FileNameString.Text
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            End If
+                        End If
+
+                    Case "FULL_REPLACE_NUM_PREFIX"
+
+                        ' The Integer counter is concatenated as its decimal text. With counter 3 and
+                        ' text "img", a ".jpg" file becomes "3img.jpg".
+                        NewNameNC = LoopTempNum & txt_FileNameString.Text
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            End If
+                        End If
+
+                    Case "FULL_REPLACE_NUM_SUFFIX"
+                        NewNameNC = txt_FileNameString.Text & LoopTempNum
+
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            End If
+                        End If
+
+                    ' The existence check runs twice: once on the text with its literal '#' and again
+                    ' after '#' is replaced by the counter.
+                    Case "FULL_REPLACE_NUM_REPLACE"
+
+                        NewNameNC = txt_FileNameString.Text
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
+                            If Not SrcFileNameNC = NewNameNC Then
+
+                                NewNameNC = fc.FN_PartReplaceFileName(NewNameNC & XTNStr, "#", LoopTempNum)
+                                destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                                If System.IO.File.Exists(destFullNameWC) Then
+                                Else
+                                    If Not SrcFileNameNC = NewNameNC Then
+                                        My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                    End If
                                 End If
                             End If
                         End If
-                    End If
 
-                Case "NUM_PREFIX"
+                    Case "NUM_PREFIX"
 
-                    NewNameNC = fc.FN_PrefixFileName(SrcFileNameNC, LoopTempNum)
+                        NewNameNC = fc.FN_PrefixFileName(SrcFileNameNC, LoopTempNum)
 
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
 
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
 
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
 
-                        End If
-
-                    End If
-
-                Case "NUM_SUFFIX"
-                    NewNameNC = fc.FN_SuffixFileName(SrcFileNameNC, LoopTempNum)
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
-
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
-
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            End If
 
                         End If
 
-                    End If
+                    Case "NUM_SUFFIX"
+                        NewNameNC = fc.FN_SuffixFileName(SrcFileNameNC, LoopTempNum)
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
 
-                Case "NUM_REPLACE"
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
 
-                    ' Here the '#' is searched for in the current file name, not in the "with"
-                    ' text.
-                    NewNameNC = fc.FN_PartReplaceFileName(SrcFileNameNC, "#", LoopTempNum)
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
 
-                    destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+                            End If
 
-                    If System.IO.File.Exists(destFullNameWC) Then
-                    Else
-                        If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
                         End If
-                    End If
 
-            End Select
+                    Case "NUM_REPLACE"
+
+                        ' Here the '#' is searched for in the current file name, not in the "with"
+                        ' text.
+                        NewNameNC = fc.FN_PartReplaceFileName(SrcFileNameNC, "#", LoopTempNum)
+
+                        destFullNameWC = StartingFolder & "\" & NewNameNC & XTNStr
+
+                        If System.IO.File.Exists(destFullNameWC) Then
+                        Else
+                            If Not SrcFileNameNC = NewNameNC Then
+                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                            End If
+                        End If
+
+                End Select
+            Catch ex As Exception
+                ' The file keeps its name and the loop goes on; the message stays in the status
+                ' line. A case change whose second step failed is moved back from the
+                ' intermediate name.
+                If Not System.IO.File.Exists(DestFullNameNC) Then My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, SrcFileNameNC)
+                lbl_Status.Text = ex.Message
+                lbl_Status.ForeColor = Color.Red
+            End Try
 
             ' The counter advances once for every listed file, including files that were skipped
             ' or kept their name. With StartNum 1 and StepNum 2, three files get 1, 3 and 5, and
@@ -912,7 +924,8 @@ Optional ByVal NewTitle As String = "") As Boolean
             ' Closing the reader closes the response, which frees the connection for the next check.
             ObjStreamReader.Close()
 
-            If UpdateContents.Contains(Application.ProductVersion) Then
+            ' version.txt names the latest version, so a text that names this one means it is current.
+            If Not UpdateContents.Contains(Application.ProductVersion) Then
                 lbl_Status.Text = "new version is available ! Please visit the link below."
                 lbl_Status.ForeColor = Color.Black
             Else

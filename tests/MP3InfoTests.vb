@@ -26,6 +26,10 @@ Public Class MP3InfoTests
         Assert.Equal(Global.BelneTor.ID3V1.ID3Version.ID3V11, read.TagVersion)
         Assert.Equal("hi", read.Comment)
         Assert.Equal(7, read.Track)
+        Dim title = "Café " & New String("x"c, 30)
+        Global.BelneTor.MP3OperationsBLL.UpdateMp3Title(FileName, Path.GetFileName(FileName), title)
+        Assert.Equal(Audio.Length + 128, New FileInfo(FileName).Length)
+        Assert.Equal(Left(title, 30), Tags.GetID3v1Tag(FileName).Title)
     End Sub
 
     <Fact>

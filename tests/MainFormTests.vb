@@ -106,6 +106,16 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub AFailedRenameKeepsTheNameAndTheOtherFilesGoOn()
+        Browse("A.txt", "a.txt", "C.TXT")
+        Form.chkb_generic_1.Checked = True
+        Go(".txt")
+        Assert.Equal("A.txt|a.txt|c.txt", Names())
+        Assert.Contains("already exists", Form.lbl_Status.Text)
+        Assert.Equal(Drawing.Color.Red, Form.lbl_Status.ForeColor)
+    End Sub
+
+    <Fact>
     Public Sub RemovesNumbersThenSpecialCharactersKeepingSpaces()
         Browse("my-song 01.txt")
         Form.chkb_generic_2.Checked = True

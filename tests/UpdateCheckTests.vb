@@ -30,12 +30,12 @@ Public Class UpdateCheckTests
             ' Application.ProductVersion, as the program (the entry assembly) reads it.
             Dim version = GetType(Global.BelneTor.MainForm).Assembly.GetCustomAttributes(False) _
                 .OfType(Of Reflection.AssemblyInformationalVersionAttribute)().Single().InformationalVersion
-            File.WriteAllText(Path.Combine(folder, "version.txt"), "new: " & version)
-            form.btn_checkupdate.PerformClick()
-            Assert.Equal("new version is available ! Please visit the link below.", form.lbl_Status.Text)
-            File.WriteAllText(Path.Combine(folder, "version.txt"), "0.0")
+            File.WriteAllText(Path.Combine(folder, "version.txt"), "latest: " & version)
             form.btn_checkupdate.PerformClick()
             Assert.Equal("you have the latest version of BelneTor", form.lbl_Status.Text)
+            File.WriteAllText(Path.Combine(folder, "version.txt"), "latest: 9.9")
+            form.btn_checkupdate.PerformClick()
+            Assert.Equal("new version is available ! Please visit the link below.", form.lbl_Status.Text)
             File.Delete(Path.Combine(folder, "version.txt"))
             form.btn_checkupdate.PerformClick()
             Assert.Contains("404", form.lbl_Status.Text)
