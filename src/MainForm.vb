@@ -9,7 +9,7 @@ Public Class MainForm
         Dim IncludeMP3 As Integer = 0
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         dt = New DataTable()
         extnCol = New DataColumn("extn", Type.GetType("System.String"))
         countCol = New DataColumn("count", Type.GetType("System.Int32"))
@@ -80,7 +80,7 @@ Public Class MainForm
                     End If
                 Next j
                 If (Not blnMatched) Then
-                    ' dt is the same table as ds.Tables(0), since Form1_Load added it to ds. The
+                    ' dt is the same table as ds.Tables(0), since MainForm_Load added it to ds. The
                     ' lookup above and this insert must keep using the same table.
                     dr = dt.NewRow()
                     dr("extn") = fileXTN
@@ -864,7 +864,7 @@ Optional ByVal NewTitle As String = "") As Boolean
     End Function
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cleanup_Reset.Click
+    Private Sub btn_Cleanup_Reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cleanup_Reset.Click
         chkb_generic_1.Checked = False
         chkb_generic_2.Checked = False
         chkb_generic_3.Checked = False
