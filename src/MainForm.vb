@@ -367,12 +367,12 @@ Public Class MainForm
     Private Function LoopThroughFiles(ByVal StartingFolder As String, ByVal CheckSubFolder As Boolean, ByVal FileExtnType As String, ByVal FileOperation As String, Optional ByRef StartNum As Integer = 1, Optional ByVal StepNum As Integer = 1, Optional ByVal ResetAtFolder As Boolean = True, Optional ByVal ShortenBy As Integer = 5, Optional ByVal ShortSideFrom As String = "L") As Boolean
 
         'This function gathers all files with the given extension in the folder 
-        Dim DestDir As New System.IO.DirectoryInfo(StartingFolder)
+        Dim StartDir As New System.IO.DirectoryInfo(StartingFolder)
         Dim sourceFileNC As String = "" 'FILE name No CASE
         Dim sourceFileWC As String = ""      'FILE name WITH CASE
         Dim SrcFileNameNC As String = ""     'FILE NAME NO CASE
         Dim SrcFileNameWC As String = ""     'FILE NAME WITH CASE
-        Dim DestFullNameNC As String = ""    'DEST FILE NAME NO CASE
+        Dim SrcFullNameNC As String = ""    'SOURCE FULL NAME NO CASE
         Dim fc As New FileNameChangesL
         Dim i As Integer = 0
         Dim SubFolder As String = ""
@@ -405,12 +405,12 @@ Public Class MainForm
         ' returns an array built before any rename, so renamed files are not revisited in this
         ' pass. A file with no extension appears in the scan as "", and checking it gives the
         ' pattern "*", which matches every file in the folder. ".com" and ".exe" files are left out.
-        For Each fi As System.IO.FileInfo In DestDir.GetFiles()
+        For Each fi As System.IO.FileInfo In StartDir.GetFiles()
             XTNStr = LCase(fi.Extension)
             If (FileExtnType <> "*" And FileExtnType <> "*" & XTNStr) Or XTNStr = ".com" Or XTNStr = ".exe" Then Continue For
 
             SrcFileNameNC = fi.Name
-            DestFullNameNC = fi.FullName
+            SrcFullNameNC = fi.FullName
 
 
             Try
@@ -429,7 +429,7 @@ Public Class MainForm
                             ' moved to an intermediate name and then to the new one. The intermediate
                             ' name is "temp1900" plus the lowercased extension, and it must not
                             ' already exist in this folder.
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
+                            My.Computer.FileSystem.RenameFile(SrcFullNameNC, "temp1900" & XTNStr)
                             My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
 
 
@@ -440,7 +440,7 @@ Public Class MainForm
                         NewNameNC = UCase(SrcFileNameNC)
 
                         If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
+                            My.Computer.FileSystem.RenameFile(SrcFullNameNC, "temp1900" & XTNStr)
                             My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
 
 
@@ -452,7 +452,7 @@ Public Class MainForm
                         NewNameNC = StrConv(SrcFileNameNC, vbProperCase)
 
                         If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
+                            My.Computer.FileSystem.RenameFile(SrcFullNameNC, "temp1900" & XTNStr)
                             My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
 
                         End If
@@ -462,7 +462,7 @@ Public Class MainForm
                         NewNameNC = fc.FN_CamelCase(SrcFileNameNC)
 
                         If Not SrcFileNameNC = NewNameNC Then
-                            My.Computer.FileSystem.RenameFile(DestFullNameNC, "temp1900" & XTNStr)
+                            My.Computer.FileSystem.RenameFile(SrcFullNameNC, "temp1900" & XTNStr)
                             My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, NewNameNC)
 
                         End If
@@ -480,7 +480,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
                         End If
@@ -496,7 +496,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
                         End If
@@ -511,7 +511,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
                         End If
@@ -528,7 +528,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
                         End If
@@ -545,7 +545,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
                         End If
@@ -561,7 +561,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
                         End If
@@ -576,7 +576,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
                         End If
@@ -592,7 +592,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
                         End If
@@ -607,7 +607,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
 
@@ -621,7 +621,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
 
@@ -634,7 +634,7 @@ Public Class MainForm
                         If System.IO.File.Exists(destFullNameWC) Then
                         Else
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
                             End If
                         End If
 
@@ -648,7 +648,7 @@ Public Class MainForm
                         If System.IO.File.Exists(destFullNameWC) Then
                         Else
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
                             End If
                         End If
 
@@ -662,7 +662,7 @@ Public Class MainForm
                         If System.IO.File.Exists(destFullNameWC) Then
                         Else
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
                             End If
                         End If
 
@@ -674,7 +674,7 @@ Public Class MainForm
                         If System.IO.File.Exists(destFullNameWC) Then
                         Else
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
                             End If
                         End If
 
@@ -696,7 +696,7 @@ Public Class MainForm
                                 If System.IO.File.Exists(destFullNameWC) Then
                                 Else
                                     If Not SrcFileNameNC = NewNameNC Then
-                                        My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                        My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
                                     End If
                                 End If
                             End If
@@ -712,7 +712,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
 
@@ -726,7 +726,7 @@ Public Class MainForm
                         Else
 
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
 
                             End If
 
@@ -743,7 +743,7 @@ Public Class MainForm
                         If System.IO.File.Exists(destFullNameWC) Then
                         Else
                             If Not SrcFileNameNC = NewNameNC Then
-                                My.Computer.FileSystem.RenameFile(DestFullNameNC, NewNameNC & XTNStr)
+                                My.Computer.FileSystem.RenameFile(SrcFullNameNC, NewNameNC & XTNStr)
                             End If
                         End If
 
@@ -752,7 +752,7 @@ Public Class MainForm
                 ' The file keeps its name and the loop goes on; the message stays in the status
                 ' line. A case change whose second step failed is moved back from the
                 ' intermediate name.
-                If Not System.IO.File.Exists(DestFullNameNC) Then My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, SrcFileNameNC)
+                If Not System.IO.File.Exists(SrcFullNameNC) Then My.Computer.FileSystem.RenameFile(StartingFolder & "\temp1900" & XTNStr, SrcFileNameNC)
                 lbl_Status.Text = ex.Message
                 lbl_Status.ForeColor = Color.Red
             End Try
@@ -826,12 +826,12 @@ Public Class MainForm
 Optional ByVal NewTitle As String = "") As Boolean
 
         'This function gathers all files with the given extension in the folder 
-        Dim DestDir As New System.IO.DirectoryInfo(StartingFolder)
+        Dim StartDir As New System.IO.DirectoryInfo(StartingFolder)
         Dim sourceFileNC As String = "" 'FILE name No CASE
         Dim sourceFileWC As String = ""      'FILE name WITH CASE
         Dim SrcFileNameNC As String = ""     'FILE NAME NO CASE
         Dim SrcFileNameWC As String = ""     'FILE NAME WITH CASE
-        Dim DestFullNameNC As String = ""    'DEST FILE NAME NO CASE
+        Dim SrcFullNameNC As String = ""    'SOURCE FULL NAME NO CASE
         Dim i As Integer = 0
         Dim SubFolder As String = ""
         Dim NewNameNC As String = ""
@@ -846,14 +846,14 @@ Optional ByVal NewTitle As String = "") As Boolean
 
         End If
 
-        For Each fi As System.IO.FileInfo In DestDir.GetFiles("*.mp3")
+        For Each fi As System.IO.FileInfo In StartDir.GetFiles("*.mp3")
 
             SrcFileNameNC = fi.Name
-            DestFullNameNC = fi.FullName
+            SrcFullNameNC = fi.FullName
 
             If UpdateTitle Then
                 If CurrentFileNameAsTitle Then
-                    MP3OperationsBLL.UpdateMp3Title(DestFullNameNC, SrcFileNameNC, NewTitle)
+                    MP3OperationsBLL.UpdateMp3Title(SrcFullNameNC, SrcFileNameNC, NewTitle)
                 End If
 
             End If
