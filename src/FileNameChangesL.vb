@@ -32,7 +32,6 @@ Public Class FileNameChangesL
         Dim StrLetter As String = ""
         Dim asciiNumber As Integer = 0
         Dim newStr As String = ""
-        Dim toUpper As Boolean = True
         Dim isExtnDot As Integer = 0
 
         'Find if the filename has an extension
@@ -63,7 +62,6 @@ Public Class FileNameChangesL
         Dim StrLetter As String = ""
         Dim asciiNumber As Integer = 0
         Dim newStr As String = ""
-        Dim toUpper As Boolean = True
         Dim isExtnDot As Integer = 0
 
         'Find if the filename has an extension
@@ -97,7 +95,6 @@ Public Class FileNameChangesL
         Dim asciiNumber As Integer = 0
         Dim asciiNumberPrev As Integer = 0
         Dim newStr As String = ""
-        Dim toUpper As Boolean = True
         Dim isExtnDot As Integer = 0
 
         'Find if the filename has an extension
@@ -152,7 +149,6 @@ Public Class FileNameChangesL
         Dim StrLetter As String = ""
         Dim asciiNumber As Integer = 0
         Dim newStr As String = ""
-        Dim toUpper As Boolean = True
         Dim isExtnDot As Integer = 0
 
         'Find if the filename has an extension
@@ -176,10 +172,7 @@ Public Class FileNameChangesL
     End Function
     Public Function FN_ShortenString(ByVal currentStr As String, ByVal WhichSide As String, ByVal ByHowManyCharacters As Integer) As String
         Dim intX As Integer = 0
-        Dim StrLetter As String = ""
-        Dim asciiNumber As Integer = 0
         Dim newStr As String = ""
-        Dim toUpper As Boolean = True
         Dim isExtnDot As Integer = 0
 
         'Find if the filename has an extension
@@ -206,11 +199,7 @@ Public Class FileNameChangesL
         Return newStr
     End Function
     Public Function FN_PrefixFileName(ByVal currentStr As String, ByVal PrefixStr As String) As String
-        Dim intX As Integer = 0
-        Dim StrLetter As String = ""
-        Dim asciiNumber As Integer = 0
         Dim newStr As String = ""
-        Dim toUpper As Boolean = True
         Dim isExtnDot As Integer = 0
 
         'Find if the filename has an extension
@@ -225,11 +214,7 @@ Public Class FileNameChangesL
         Return newStr
     End Function
     Public Function FN_SuffixFileName(ByVal currentStr As String, ByVal SuffixStr As String) As String
-        Dim intX As Integer = 0
-        Dim StrLetter As String = ""
-        Dim asciiNumber As Integer = 0
         Dim newStr As String = ""
-        Dim toUpper As Boolean = True
         Dim isExtnDot As Integer = 0
 
         'Find if the filename has an extension
@@ -244,11 +229,7 @@ Public Class FileNameChangesL
         Return newStr
     End Function
     Public Function FN_PartReplaceFileName(ByVal currentStr As String, ByVal StrToReplace As String, ByVal StrToReplaceWith As String) As String
-        Dim intX As Integer = 0
-        Dim StrLetter As String = ""
-        Dim asciiNumber As Integer = 0
         Dim newStr As String = ""
-        Dim toUpper As Boolean = True
         Dim isExtnDot As Integer = 0
 
         'Find if the filename has an extension

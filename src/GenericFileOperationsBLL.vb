@@ -10,14 +10,11 @@ Module GenericFileOperationsBLL
 
         Dim StartFolder As DirectoryInfo = New DirectoryInfo(StartingFolder)
 
-        Dim FileNameExtn As String = ""
         Dim FileNameOnly As String = ""
         Dim CurrentFileNameAndPath As String = ""
         Dim NewFileName As String = ""
         Dim SubFoldersInCurrent() As String
         Dim FolInCurr As String
-        Dim FileIsLocked As Boolean = False
-        Dim CurrentExtn As String = ""
 
         If CheckSubFolder = True Then
             ' Every subfolder is walked. FileExtnType filters the files below.
@@ -30,7 +27,6 @@ Module GenericFileOperationsBLL
         For Each FilInCurr As FileInfo In StartFolder.GetFiles(FileExtnType)
 
             'Get various file and folder names
-            CurrentExtn = LCase(FilInCurr.Extension)
             FileNameOnly = LCase(FilInCurr.Name)
             CurrentFileNameAndPath = FilInCurr.FullName
             Select Case FileOperation

@@ -45,7 +45,6 @@ Public Class MainForm
     Private Function FileCounter(ByVal StartingFolder As String, ByVal CheckSubFolder As Boolean) As DataSet
 
         Dim StartDir As New System.IO.DirectoryInfo(StartingFolder)
-        Dim ext As String = ""
         Dim j As Integer
         Dim SubFolder As String
         Dim blnMatched As Boolean = False
@@ -103,10 +102,7 @@ Public Class MainForm
 
 
     Private Sub GoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoButton.Click
-        Dim i As Integer = 0
         Dim startNum As Integer = 0
-        Dim fc As New FileNameChangesL
-        Dim newFileName As String = ""
         Dim itemIndex As Integer = 0
         Dim itemName As String = ""
         Dim FileChangeType As Integer = 0
@@ -368,26 +364,19 @@ Public Class MainForm
 
         'This function gathers all files with the given extension in the folder 
         Dim StartDir As New System.IO.DirectoryInfo(StartingFolder)
-        Dim sourceFileNC As String = "" 'FILE name No CASE
-        Dim sourceFileWC As String = ""      'FILE name WITH CASE
         Dim SrcFileNameNC As String = ""     'FILE NAME NO CASE
-        Dim SrcFileNameWC As String = ""     'FILE NAME WITH CASE
         Dim SrcFullNameNC As String = ""    'SOURCE FULL NAME NO CASE
         Dim fc As New FileNameChangesL
-        Dim i As Integer = 0
         Dim SubFolder As String = ""
         Dim NewNameNC As String = ""
         Dim destFullNameWC As String = ""
-        Dim CopyFailFl As Boolean = False
         Dim XTNStr As String = ""
         Dim LoopTempNum As Integer = 0
-        Dim StepIncrement As Integer = 0
 
         ' The recursive call below passes the running count. Unless ResetAtFolder is set, it
         ' comes back advanced, so the count runs on across folders; otherwise every folder
         ' starts again at StartNum.
         LoopTempNum = StartNum
-        StepIncrement = StepNum
 
         ' Subfolders are handled before this folder's own files, and each receives the same
         ' operation and arguments.
@@ -760,7 +749,7 @@ Public Class MainForm
             ' The counter advances once for every listed file, including files that were skipped
             ' or kept their name. With StartNum 1 and StepNum 2, three files get 1, 3 and 5, and
             ' the third still gets 5 when the second is skipped.
-            LoopTempNum = LoopTempNum + StepIncrement
+            LoopTempNum = LoopTempNum + StepNum
         Next
 
         If Not ResetAtFolder Then StartNum = LoopTempNum
@@ -770,11 +759,8 @@ Public Class MainForm
 
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         Dim i As Integer = 0
-        Dim j As Integer = 0
-        Dim startNum As Integer = 0
         Dim FolderGatherStr As String = ""
         Dim FolderLookingAt As String = ""
-        Dim FileCount As Integer = 0
 
         ' DataSet.Clear removes rows but keeps the table, so dt stays attached for FileCounter.
         ' The lists are cleared before the dialog opens, so cancelling it leaves them empty.
@@ -827,16 +813,9 @@ Optional ByVal NewTitle As String = "") As Boolean
 
         'This function gathers all files with the given extension in the folder 
         Dim StartDir As New System.IO.DirectoryInfo(StartingFolder)
-        Dim sourceFileNC As String = "" 'FILE name No CASE
-        Dim sourceFileWC As String = ""      'FILE name WITH CASE
         Dim SrcFileNameNC As String = ""     'FILE NAME NO CASE
-        Dim SrcFileNameWC As String = ""     'FILE NAME WITH CASE
         Dim SrcFullNameNC As String = ""    'SOURCE FULL NAME NO CASE
-        Dim i As Integer = 0
         Dim SubFolder As String = ""
-        Dim NewNameNC As String = ""
-        Dim destFullNameWC As String = ""
-        Dim CopyFailFl As Boolean = False
 
         If CheckSubFolder Then
             Dim subDirs() As String = System.IO.Directory.GetDirectories(StartingFolder)
