@@ -2,6 +2,8 @@ Imports System.Text
 Imports System.IO
 Public Class MP3Info
     Private mFileName As String
+    ' ID3v1 text is one byte a character, in ISO-8859-1; the tag is read and written in it.
+    Private Shared ReadOnly TagEncoding As Encoding = Encoding.GetEncoding("ISO-8859-1")
 
     Public Function GetID3v1Tag(Optional ByVal FileName As String = "") As ID3V1
         Dim fs As FileStream
@@ -69,8 +71,7 @@ Public Class MP3Info
                 fs.Seek(0, SeekOrigin.End)
             End If
 
-            ' ID3v1 text is one byte a character, in ISO-8859-1, as ByteToString reads it.
-            bw = New BinaryWriter(fs, Encoding.GetEncoding("ISO-8859-1"))
+            bw = New BinaryWriter(fs, TagEncoding)
 
 
             'Write tag information
@@ -102,6 +103,6 @@ Public Class MP3Info
     Private Function ByteToString(ByVal Expression() As Byte, Optional ByVal Index As Integer = 0, Optional ByVal Length As Integer = 0) As String
         ' A Length of 0 means the whole array, so a call can never ask for zero bytes.
         If Length = 0 Then Length = Expression.Length
-        Return Encoding.GetEncoding("ISO-8859-1").GetString(Expression, Index, Length)
+        Return TagEncoding.GetString(Expression, Index, Length)
     End Function
 End Class
